@@ -34,6 +34,11 @@ Public Class JobTests
     End Function
 
     Private Shared Sub Register(ByVal f As main, ByVal given As Date, ByVal name As String, ByVal item As String, ByVal returned As Boolean)
+        Fill(f, given, name, item, returned)
+        f.cmd登録.PerformClick()
+    End Sub
+
+    Private Shared Sub Fill(ByVal f As main, ByVal given As Date, ByVal name As String, ByVal item As String, ByVal returned As Boolean)
         f.dateいただいた日.Value = given
         f.cbo氏名.Text = name
         f.cboいただいた物.Text = item
@@ -45,7 +50,6 @@ Public Class JobTests
             f.cbo返した物.Text = "タオル"
             f.txt金額2.Text = "1500"
         End If
-        f.cmd登録.PerformClick()
     End Sub
 
     Private Shared Function RecordName(ByVal given As Date, ByVal name As String, ByVal item As String) As String
@@ -159,13 +163,7 @@ Public Class JobTests
     <Fact>
     Public Sub Job7_ClearEmptiesTheInput()
         Dim f As main = Start()
-        f.cbo氏名.Text = "山田"
-        f.cboいただいた物.Text = "お菓子"
-        f.txt金額.Text = "3000"
-        f.txt備考.Text = "礼状済"
-        f.chkお返し済み.Checked = True
-        f.cbo返した物.Text = "タオル"
-        f.txt金額2.Text = "1500"
+        Fill(f, #12/1/2026#, "山田", "お菓子", True)
         f.cmdクリア.PerformClick()
         AssertInputEmpty(f)
     End Sub
