@@ -42,11 +42,6 @@ Namespace AxSHDocVw
         Public Sub [Stop]()
         End Sub
 
-        Public Overrides Sub Refresh()
-            Text = LocationURL
-            MyBase.Refresh()
-        End Sub
-
         Private Sub MoveTo(ByVal index As Integer)
             If index < 0 OrElse index >= history.Count Then
                 Throw New InvalidOperationException("There is no page to go to.")
