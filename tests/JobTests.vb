@@ -8,11 +8,13 @@ Public Class JobTests
     Private ReadOnly app As String = Application.StartupPath
     Private ReadOnly records As String = Path.Combine(app, "保存フォルダ")
     Private ReadOnly preview As String = Path.Combine(app, "htmlフォルダ", "preview.html")
+    Private ReadOnly names As String = Path.Combine(app, "メンテナンス", "name.txt")
+    Private ReadOnly goods As String = Path.Combine(app, "メンテナンス", "goods.txt")
 
     Public Sub New()
         If Directory.Exists(records) Then Directory.Delete(records, True)
-        File.WriteAllLines(Path.Combine(app, "メンテナンス", "name.txt"), {"山田", "佐藤"})
-        File.WriteAllLines(Path.Combine(app, "メンテナンス", "goods.txt"), {"お菓子", "タオル"})
+        File.WriteAllLines(names, {"山田", "佐藤"})
+        File.WriteAllLines(goods, {"お菓子", "タオル"})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -211,14 +213,14 @@ Public Class JobTests
         m.cmd登録.PerformClick()
         m.txtGoods.Text = "花"
         m.cmd登録2.PerformClick()
-        Assert.Equal({"山田", "佐藤", "鈴木"}, File.ReadAllLines(Path.Combine(app, "メンテナンス", "name.txt")))
-        Assert.Equal({"お菓子", "タオル", "花"}, File.ReadAllLines(Path.Combine(app, "メンテナンス", "goods.txt")))
+        Assert.Equal({"山田", "佐藤", "鈴木"}, File.ReadAllLines(names))
+        Assert.Equal({"お菓子", "タオル", "花"}, File.ReadAllLines(goods))
         m.lstName.SelectedIndex = 0
         m.cmd削除.PerformClick()
         m.lstGoods.SelectedIndex = 1
         m.cmd削除2.PerformClick()
-        Assert.Equal({"佐藤", "鈴木"}, File.ReadAllLines(Path.Combine(app, "メンテナンス", "name.txt")))
-        Assert.Equal({"お菓子", "花"}, File.ReadAllLines(Path.Combine(app, "メンテナンス", "goods.txt")))
+        Assert.Equal({"佐藤", "鈴木"}, File.ReadAllLines(names))
+        Assert.Equal({"お菓子", "花"}, File.ReadAllLines(goods))
         m.Close()
         Application.DoEvents()
         Dim fresh As main = OpenForms().OfType(Of main)().Single(Function(x) x.Visible)
