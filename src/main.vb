@@ -35,6 +35,13 @@ Public Class main
         ' One file number serves all three reads because each file is closed before the next open.
         Fileno = FreeFile()
 
+        ' On the first start the files don't exist yet; Append makes them empty and keeps any
+        ' that are there, so the reads below always find them.
+        FileOpen(Fileno, Namepath, OpenMode.Append)
+        FileClose(Fileno)
+        FileOpen(Fileno, Goodspath, OpenMode.Append)
+        FileClose(Fileno)
+
         cbo氏名.Items.Clear()
         FileOpen(Fileno, Namepath, OpenMode.Input)
         Do Until EOF(Fileno)
@@ -73,7 +80,12 @@ Public Class main
 
         ' The file name is long date plus name plus item. Saving the same three values again
         ' overwrites the earlier record, because the writer below is opened without append.
-        hozonFolder = Application.StartupPath & "\保存フォルダ\" & Format(Me.dateいただいた日.Value, "long date") & "に" & Me.cbo氏名.Text & "さんにいただいた" & Me.cboいただいた物.Text & ".txt"
+        ' Characters that a file name can't hold become "_"; the record itself keeps them.
+        hozonFolder = Format(Me.dateいただいた日.Value, "long date") & "に" & Me.cbo氏名.Text & "さんにいただいた" & Me.cboいただいた物.Text & ".txt"
+        For Each c As Char In "\/:*?""<>|"
+            hozonFolder = hozonFolder.Replace(c, "_"c)
+        Next
+        hozonFolder = Application.StartupPath & "\保存フォルダ\" & hozonFolder
 
         ' Name and item are both required; an empty one would leave a gap in the file name built
         ' above.
@@ -163,7 +175,7 @@ Public Class main
         If CBool(bunkatsu(5)) = True Then
             bunkatsu(5) = True
             kaesita = "お返し済み"
-        ElseIf CBool(bunkatsu(5)) = False Or CBool("") Then
+        ElseIf CBool(bunkatsu(5)) = False Or bunkatsu(5) = "" Then
             bunkatsu(5) = False
             kaesita = "まだです"
         End If
@@ -218,8 +230,8 @@ Public Class main
         "<tr><td width = 120px class = waku1>金額</td>" & _
         "<td class = waku>" & bunkatsu(8) & "</td></tr></table>" & _
         "<hr><p class = title>お返しを探しましょう♪</p>" & _
-        "<table><tr><td><form method=get action=http://pt.afl.rakuten.co.jp/c/YOUR_AFFILIATE_ID/ target=_blank><div align=center><input type=hidden name=sv value=2><input type=hidden name=p value=0><table width=150 border=0 cellspacing=0 cellpadding=1 bgcolor=#bf0000><tr><td align=center><table cellspacing=0 cellpadding=3 border=0 width=100% bgcolor=#FFFFFF><tr><td bgcolor=#bf0000 align=center><b><font size=2 color=#FFFFFF>楽天で探す</font></b></td></tr><tr bgcolor=#fffcdd><td nowrap align=center><input type=text size=25 name=sitem value=" & Me.cboいただいた物.Text & "></td></tr><tr bgcolor=#fffcdd><td align=center><input type=submit value=商品検索 name=submit></td></tr><tr><td nowrap align=center><img src=https://image.rakuten.co.jp/com/img/logo/base/w080.gif width=80 height=36 border=0 alt=楽天市場></td></tr></table></td></tr></table><img src=http://ba.afl.rakuten.co.jp/b/YOUR_AFFILIATE_ID width=1 height=1 border=0></div></form></td>" & _
-        "<td valign=top><form action=http://www.amazon.co.jp/exec/obidos/external-search target=_blank><div align=center><input type=hidden name=tag value=YOUR_ASSOCIATE_TAG /><input type=hidden name=encoding-string-jp value=日本語 /><table class=normal border=0 cellpadding=1 cellspacing=0 align=default><tr><td><table border=0 cellpadding=2 cellspacing=0 align=center style=background-color:#fff; border: 1px solid #000000 !important;><tr border=0><td style=background-color:#fff align=right valign=middle><span style=font-family: verdana,arial,helvetica,sans-serif; font-size:10px !important; font-weight:bold !important;>サーチ:</span> </td><td style=background-color:#fff align=left valign=middle><select name=index><option value=blended>全商品</option><option value=dvd-jp >DVD</option><option value=toys-jp >おもちゃ＆ホビー</option><option value=electronics-jp >エレクトロニクス</option><option value=classical-jp >クラシックミュージック</option><option value=videogames-jp >ゲーム</option><option value=software-jp >ソフトウェア</option><option value=vhs-jp >ビデオ</option><option value=kitchen-jp >ホーム＆キッチン</option><option value=music-jp >ミュージック</option><option value=books-jp >本</option><option value=books-us >洋書</option></select></td></tr><tr border=0><td style=background-color:#fff align=right valign=middle><span style=font-family: verdana,arial,helvetica,sans-serif; font-size:10px !important; font-weight:bold !important;>キーワード:</span> </td><td style=background-color:#fff align=left valign=middle><input type=text name=keyword size=20 value=" & Me.cboいただいた物.Text & "><input type=image border=0 value=Go name=Submit src=http://g-images.amazon.com/images/G/09/associates/build-links/ap-search-go-btn.gif alt=[ Go ] align=absmiddle /></td></tr><tr><td colspan=2 valign=top align=center style=background-color:#000;><a href=http://www.amazon.co.jp/exec/obidos/redirect-home/YOUR_ASSOCIATE_TAG> <img src=http://g-images.amazon.com/images/G/09/associates/build-links/searchbox-logo-126x32.gif height=36 border=0 width=126 alt=Amazon.co.jp のロゴ /></a> </td></tr></table></td></tr></table></div></form></td></tr></table>" & _
+        "<table><tr><td><form method=get action=http://pt.afl.rakuten.co.jp/c/YOUR_AFFILIATE_ID/ target=_blank><div align=center><input type=hidden name=sv value=2><input type=hidden name=p value=0><table width=150 border=0 cellspacing=0 cellpadding=1 bgcolor=#bf0000><tr><td align=center><table cellspacing=0 cellpadding=3 border=0 width=100% bgcolor=#FFFFFF><tr><td bgcolor=#bf0000 align=center><b><font size=2 color=#FFFFFF>楽天で探す</font></b></td></tr><tr bgcolor=#fffcdd><td nowrap align=center><input type=text size=25 name=sitem value=""" & Me.cboいただいた物.Text & """></td></tr><tr bgcolor=#fffcdd><td align=center><input type=submit value=商品検索 name=submit></td></tr><tr><td nowrap align=center><img src=https://image.rakuten.co.jp/com/img/logo/base/w080.gif width=80 height=36 border=0 alt=楽天市場></td></tr></table></td></tr></table><img src=http://ba.afl.rakuten.co.jp/b/YOUR_AFFILIATE_ID width=1 height=1 border=0></div></form></td>" & _
+        "<td valign=top><form action=http://www.amazon.co.jp/exec/obidos/external-search target=_blank><div align=center><input type=hidden name=tag value=YOUR_ASSOCIATE_TAG /><input type=hidden name=encoding-string-jp value=日本語 /><table class=normal border=0 cellpadding=1 cellspacing=0 align=default><tr><td><table border=0 cellpadding=2 cellspacing=0 align=center style=background-color:#fff; border: 1px solid #000000 !important;><tr border=0><td style=background-color:#fff align=right valign=middle><span style=font-family: verdana,arial,helvetica,sans-serif; font-size:10px !important; font-weight:bold !important;>サーチ:</span> </td><td style=background-color:#fff align=left valign=middle><select name=index><option value=blended>全商品</option><option value=dvd-jp >DVD</option><option value=toys-jp >おもちゃ＆ホビー</option><option value=electronics-jp >エレクトロニクス</option><option value=classical-jp >クラシックミュージック</option><option value=videogames-jp >ゲーム</option><option value=software-jp >ソフトウェア</option><option value=vhs-jp >ビデオ</option><option value=kitchen-jp >ホーム＆キッチン</option><option value=music-jp >ミュージック</option><option value=books-jp >本</option><option value=books-us >洋書</option></select></td></tr><tr border=0><td style=background-color:#fff align=right valign=middle><span style=font-family: verdana,arial,helvetica,sans-serif; font-size:10px !important; font-weight:bold !important;>キーワード:</span> </td><td style=background-color:#fff align=left valign=middle><input type=text name=keyword size=20 value=""" & Me.cboいただいた物.Text & """><input type=image border=0 value=Go name=Submit src=http://g-images.amazon.com/images/G/09/associates/build-links/ap-search-go-btn.gif alt=[ Go ] align=absmiddle /></td></tr><tr><td colspan=2 valign=top align=center style=background-color:#000;><a href=http://www.amazon.co.jp/exec/obidos/redirect-home/YOUR_ASSOCIATE_TAG> <img src=http://g-images.amazon.com/images/G/09/associates/build-links/searchbox-logo-126x32.gif height=36 border=0 width=126 alt=Amazon.co.jp のロゴ /></a> </td></tr></table></td></tr></table></div></form></td></tr></table>" & _
         "</body></html>"
         s2.WriteLine(previewData)
         s2.Close()

@@ -43,6 +43,8 @@ Public Class mente
         Dim fs As System.IO.StreamWriter
 
         lstName.Items.RemoveAt(lstName.SelectedIndex)
+        ' From here errors are raised, so a file that can't be written is not passed over in silence.
+        On Error GoTo 0
         temppath = System.Windows.Forms.Application.StartupPath() & "\メンテナンス\name.txt"
         fs = New System.IO.StreamWriter(temppath, False, System.Text.Encoding.Default)
         ' This is read after the removal. An emptied list gives -1, so the loop is skipped and the
@@ -88,6 +90,7 @@ Public Class mente
         Dim fs As System.IO.StreamWriter
 
         lstGoods.Items.RemoveAt(lstGoods.SelectedIndex)
+        On Error GoTo 0
         temppath = System.Windows.Forms.Application.StartupPath() & "\メンテナンス\goods.txt"
         fs = New System.IO.StreamWriter(temppath, False, System.Text.Encoding.Default)
         max = lstGoods.Items.Count - 1

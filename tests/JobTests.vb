@@ -83,6 +83,19 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job1_FirstStartWithoutListFilesMakesThemEmpty()
+        File.Delete(names)
+        File.Delete(goods)
+        ' Started on a thread of its own, so that a start that never ends fails here.
+        Dim starting As New Threading.Thread(Sub() Start().Dispose())
+        starting.IsBackground = True
+        starting.Start()
+        Assert.True(starting.Join(30000), "start hangs")
+        Assert.Equal("", File.ReadAllText(names))
+        Assert.Equal("", File.ReadAllText(goods))
+    End Sub
+
+    <Fact>
     Public Sub Job2_ReturnFieldsFollowTheBox()
         Dim f As main = Start()
         f.chkお返し済み.Checked = True
@@ -102,6 +115,8 @@ Public Class JobTests
         Assert.Equal(fields & Environment.NewLine, File.ReadAllText(Path.Combine(records, name)))
         Assert.Equal({name}, f.Filelst.Items.Cast(Of String)())
         AssertInputEmpty(f)
+        Register(f, #12/1/2026#, "山田/佐藤", "お菓子?", False)
+        Assert.True(File.Exists(Path.Combine(records, RecordName(#12/1/2026#, "山田_佐藤", "お菓子_"))))
     End Sub
 
     <Fact>
@@ -120,8 +135,8 @@ Public Class JobTests
         Dim html As String = File.ReadAllText(preview)
         Assert.Contains("<td class = waku>山田</td>", html)
         Assert.Contains("<td class = waku>お返し済み</td>", html)
-        Assert.Contains("name=sitem value=お菓子>", html)
-        Assert.Contains("name=keyword size=20 value=お菓子>", html)
+        Assert.Contains("name=sitem value=""お菓子"">", html)
+        Assert.Contains("name=keyword size=20 value=""お菓子"">", html)
         Assert.EndsWith("preview.html", f.browser1.LocationURL)
     End Sub
 
