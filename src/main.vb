@@ -116,14 +116,14 @@ Public Class main
         ' One line of nine tab-separated fields in a fixed order: given date, name, item, amount,
         ' notes, returned flag, return date, return item, return amount. Both readers pick fields
         ' by position, so the order must not change.
-        kakidasiData = Format(Me.dateいただいた日.Value, "short date") & Chr(9) & _
-                       cbo氏名.Text & Chr(9) & _
-                       Me.cboいただいた物.Text & Chr(9) & _
-                       Me.txt金額.Text & Chr(9) & _
-                       Me.txt備考.Text & Chr(9) & _
-                       Me.chkお返し済み.Checked & Chr(9) & _
-                       kaesita二 & Chr(9) & _
-                       Me.cbo返した物.Text & Chr(9) & _
+        kakidasiData = Format(Me.dateいただいた日.Value, "short date") & vbTab & _
+                       cbo氏名.Text & vbTab & _
+                       Me.cboいただいた物.Text & vbTab & _
+                       Me.txt金額.Text & vbTab & _
+                       Me.txt備考.Text & vbTab & _
+                       Me.chkお返し済み.Checked & vbTab & _
+                       kaesita二 & vbTab & _
+                       Me.cbo返した物.Text & vbTab & _
                        Me.txt金額2.Text
 
         sw.WriteLine(kakidasiData)
