@@ -247,8 +247,6 @@ Public Class main
 
         s2 = New StreamWriter(previewPath, False, System.Text.Encoding.Default)
 
-        previewData = ""
-
         previewData = "<html><style type=text/css><!--" & _
         "@import url(Level3_2.css);" & _
         "--></style><body><table>" & _

@@ -24,7 +24,6 @@ Public Class mente
         ' max is 3 and the loop writes indices 0 to 3, including the new entry.
         max = lstName.Items.Count
 
-        lp = 0
         lstName.Items.Add(txtName.Text)
         For lp = 0 To max
             fs.WriteLine(lstName.Items(lp))
@@ -73,7 +72,6 @@ Public Class mente
         ' item.
         max = lstGoods.Items.Count
 
-        lp = 0
         lstGoods.Items.Add(txtGoods.Text)
         For lp = 0 To max
             fs.WriteLine(lstGoods.Items(lp))
@@ -95,7 +93,6 @@ Public Class mente
         fs = New System.IO.StreamWriter(temppath, False, System.Text.Encoding.Default)
         max = lstGoods.Items.Count - 1
 
-        lp = 0
         For lp = 0 To max
             fs.WriteLine(lstGoods.Items(lp))
         Next
@@ -124,7 +121,7 @@ Public Class mente
         FileOpen(myFile, goodspath, OpenMode.Input)
         lstGoods.Items.Clear()
         Do Until EOF(myFile)
-            lstGoods.Items.Add((LineInput(myFile)))
+            lstGoods.Items.Add(LineInput(myFile))
         Loop
         FileClose(myFile)
 

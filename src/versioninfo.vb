@@ -17,11 +17,11 @@ Public Class versioninfo
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start(CType(LinkLabel2.Text, String))
+        System.Diagnostics.Process.Start(LinkLabel2.Text)
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' The mailto URI opens the default mail program with the subject already filled in.
-        System.Diagnostics.Process.Start("mailto:" & CType(LinkLabel1.Text, String) & "?subject=アフィリブラウザーへの問い合わせ")
+        System.Diagnostics.Process.Start("mailto:" & LinkLabel1.Text & "?subject=アフィリブラウザーへの問い合わせ")
     End Sub
 End Class
