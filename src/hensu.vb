@@ -9,7 +9,7 @@ Module hensu
     Public mydata As String = Application.StartupPath & "\itadaki.txt"
 
     Public kakidasiData As String
-    Public hozonFolder As String
+    Public hozonPath As String
     Public previewData As String
     Public previewPath As String
 

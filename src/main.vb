@@ -81,11 +81,11 @@ Public Class main
         ' The file name is long date plus name plus item. Saving the same three values again
         ' overwrites the earlier record, because the writer below is opened without append.
         ' Characters that a file name can't hold become "_"; the record itself keeps them.
-        hozonFolder = Format(Me.dateいただいた日.Value, "long date") & "に" & Me.cbo氏名.Text & "さんにいただいた" & Me.cboいただいた物.Text & ".txt"
+        hozonPath = Format(Me.dateいただいた日.Value, "long date") & "に" & Me.cbo氏名.Text & "さんにいただいた" & Me.cboいただいた物.Text & ".txt"
         For Each c As Char In "\/:*?""<>|"
-            hozonFolder = hozonFolder.Replace(c, "_"c)
+            hozonPath = hozonPath.Replace(c, "_"c)
         Next
-        hozonFolder = Application.StartupPath & "\保存フォルダ\" & hozonFolder
+        hozonPath = Application.StartupPath & "\保存フォルダ\" & hozonPath
 
         ' Name and item are both required; an empty one would leave a gap in the file name built
         ' above.
@@ -102,15 +102,15 @@ Public Class main
         End If
 
         Dim sw As StreamWriter
-        Dim kaesita二 As String
-        sw = New StreamWriter(hozonFolder, False, Encoding.Default)
+        Dim kaesitabi As String
+        sw = New StreamWriter(hozonPath, False, Encoding.Default)
 
         ' The return date is written only when the box is checked, so field 6 is empty for a
         ' record with no return yet.
         If Me.chkお返し済み.Checked = False Then
-            kaesita二 = ""
+            kaesitabi = ""
         Else
-            kaesita二 = Format(Me.date返した日.Value, "short date")
+            kaesitabi = Format(Me.date返した日.Value, "short date")
         End If
 
         ' One line of nine tab-separated fields in a fixed order: given date, name, item, amount,
@@ -122,7 +122,7 @@ Public Class main
                        Me.txt金額.Text & vbTab & _
                        Me.txt備考.Text & vbTab & _
                        Me.chkお返し済み.Checked & vbTab & _
-                       kaesita二 & vbTab & _
+                       kaesitabi & vbTab & _
                        Me.cbo返した物.Text & vbTab & _
                        Me.txt金額2.Text
 
